@@ -138,7 +138,7 @@ Public Class ReadOnlyTextBox
             rnd = myRnd.Next(WordArray.Length)
             If Not WordArray(rnd).Trim.Equals("") And Not WordArray(rnd).Trim.Equals(vbNewLine) And Not WordArray(rnd).Trim.Equals(vbCr) And Not WordArray(rnd).Trim.Equals(vbLf) Then
                 Chk = True
-                For tmp2 As Integer = 0 To cntNumber
+                For tmp2 As Integer = 0 To cntNumber - 1
                     If tmpArray(tmp2) = rnd Then
                         Chk = False
                         Exit For
