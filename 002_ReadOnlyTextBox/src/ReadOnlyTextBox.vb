@@ -163,6 +163,14 @@ Public Class ReadOnlyTextBox
     End Function
 
 
+    Public Sub New()
+        InitializeComponent()
+        ' Delete, Shift+Insert and the context menu's Cut, Paste and Delete raise no KeyPress, so
+        ' the box is read-only as well; it keeps the white background of an editable box.
+        Me.ReadOnly = True
+        Me.BackColor = System.Drawing.SystemColors.Window
+    End Sub
+
     Private Sub ReadOnlyTextBox_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Replacing the typed character stops keys from editing the text; setting Text in code
         ' still works.

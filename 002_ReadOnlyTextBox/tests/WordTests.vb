@@ -73,6 +73,10 @@ Public Class WordTests
         Dim wndProc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
         wndProc.Invoke(box, New Object() {Message.Create(box.Handle, &H102, New IntPtr(AscW("x"c)), IntPtr.Zero)})
         Assert.Equal("abc", box.Text)
+        ' Delete raises no KeyPress.
+        box.Select(0, 1)
+        wndProc.Invoke(box, New Object() {Message.Create(box.Handle, &H100, New IntPtr(Keys.Delete), IntPtr.Zero)})
+        Assert.Equal("abc", box.Text)
         form.Dispose()
     End Sub
 End Class
