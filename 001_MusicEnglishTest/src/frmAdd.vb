@@ -38,6 +38,7 @@ Public Class frmAdd
         If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
             txtPath.Text = dlg.FileName
         End If
+        dlg.Dispose()
     End Sub
 
     Private Sub cmdImageBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImageBrowse.Click
@@ -53,6 +54,7 @@ Public Class frmAdd
         ' This runs even when the dialog is cancelled, so the preview follows whatever path is
         ' typed in the box.
         imageMusic.ImageLocation = txtImage.Text
+        dlgImage.Dispose()
     End Sub
 
     Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
@@ -67,17 +69,10 @@ Public Class frmAdd
             Dim sLyrisPath As String = ""
             'Check lyris
             If radioWrite.Checked Then
-                ' Spaces are removed, so titles that differ only by spaces share one file: "My
-                ' Song" and "MySong" both give data\lyris\MySong.txt. The file is written before
-                ' the music, image and duplicate checks, so it stays on disk when one of them
-                ' returns.
+                ' Spaces are removed: "My Song" and "MySong" both give data\lyris\MySong.txt, so
+                ' the duplicate check refuses the second. The file is written only once the checks
+                ' below pass and the new row is made.
                 sLyrisPath = "data\lyris\" & sTitle.Replace(" ", "") & ".txt"
-                Try
-                    IO.File.WriteAllText(sLyrisPath, txtText.Text, System.Text.Encoding.UTF8)
-                Catch ex As Exception
-                    ' Only a message is shown; the entry is still added with this lyrics path.
-                    MessageBox.Show("Error to write lyris file.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                End Try
 
             ElseIf radioSelect.Checked Then
                 sLyrisPath = txtLyrisFile.Text.Trim()
@@ -101,8 +96,9 @@ Public Class frmAdd
             'Check exist
             dsMusicList = GetMusicList("data\musiclist.xml")
             For Each drMusic As DataRow In dsMusicList.Tables(0).Rows
-                ' Equals is case-sensitive, so "Hello" and "hello" are both accepted.
-                If sTitle.Equals(drMusic("name")) Then
+                ' Equals is case-sensitive, so "Hello" and "hello" are both accepted. Typed lyrics
+                ' may not go to a lyrics file that a song already has.
+                If sTitle.Equals(drMusic("name")) Or (radioWrite.Checked And sLyrisPath.Equals(drMusic("lyrispath").ToString, StringComparison.OrdinalIgnoreCase)) Then
                     MessageBox.Show("Exist music.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Return
                 End If
@@ -110,7 +106,7 @@ Public Class frmAdd
 
             ' The table needs the name, author, musicpath, lyrispath and imagepath columns, read
             ' from musiclist.xml. If one is missing, the error goes to the outer Catch, which
-            ' shows nothing.
+            ' says that the add failed.
             drMusicDetail = dsMusicList.Tables(0).NewRow()
             drMusicDetail("name") = sTitle
             drMusicDetail("author") = sAuthor
@@ -119,6 +115,14 @@ Public Class frmAdd
             drMusicDetail("imagepath") = sImagePath
 
             dsMusicList.Tables(0).Rows.Add(drMusicDetail)
+            If radioWrite.Checked Then
+                Try
+                    IO.File.WriteAllText(sLyrisPath, txtText.Text, System.Text.Encoding.UTF8)
+                Catch ex As Exception
+                    MessageBox.Show("Error to write lyris file.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Return
+                End Try
+            End If
             Try
                 dsMusicList.WriteXml("data\musiclist.xml")
             Catch ex As Exception
@@ -128,6 +132,7 @@ Public Class frmAdd
             MessageBox.Show("Add to list successful.", "", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Return
         Catch ex As Exception
+            MessageBox.Show("Error to add to list.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -138,5 +143,6 @@ Public Class frmAdd
         If dlgLyris.ShowDialog() = Windows.Forms.DialogResult.OK Then
             txtLyrisFile.Text = dlgLyris.FileName
         End If
+        dlgLyris.Dispose()
     End Sub
 End Class

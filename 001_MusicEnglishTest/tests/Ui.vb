@@ -82,8 +82,11 @@ Public MustInherit Class Ui
                                    Next
                                End Sub
         timer.Start()
-        action()
-        timer.Dispose()
+        Try
+            action()
+        Finally
+            timer.Dispose()
+        End Try
         If failure IsNot Nothing Then Throw failure
         Return texts
     End Function
