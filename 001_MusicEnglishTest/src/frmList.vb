@@ -54,6 +54,9 @@ Public Class frmList
                 txtTitle.Text = strMusicName
                 txtAuthor.Text = strMusicAuthor
                 txtPath.Text = strMusicPath
+                ' Cleared first, so a lyrics file that can't be read leaves the box empty, not
+                ' holding the last song's lyrics for a later Save to write here.
+                txtText.Text = ""
                 txtText.LoadFile = strLyrisPath
             End If
         Catch
@@ -71,6 +74,7 @@ Public Class frmList
         If oFD.ShowDialog = Windows.Forms.DialogResult.OK Then
             txtPath.Text = oFD.FileName
         End If
+        oFD.Dispose()
     End Sub
 
     Private Sub cmdImageBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdImageBrowse.Click
@@ -80,6 +84,7 @@ Public Class frmList
         If oFD.ShowDialog = Windows.Forms.DialogResult.OK Then
             txtImage.Text = oFD.FileName
         End If
+        oFD.Dispose()
     End Sub
 
     Private Sub cmdRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRefresh.Click
@@ -95,7 +100,7 @@ Public Class frmList
         If Not dsMusicList.Tables(0).Rows.Count <= 1 Then
             If MessageBox.Show("DELETE: Are you sure?", "Warning", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
                 For Each row As DataRow In dsMusicList.Tables(0).Rows
-                    If listMusic.SelectedItem.ToString.Equals(row("name")) Then
+                    If row("name").Equals(listMusic.SelectedItem) Then
                         ' Delete only marks the row, and WriteXml leaves marked rows out of the
                         ' file.
                         row.Delete()
@@ -118,7 +123,7 @@ Public Class frmList
     Private Sub cmdSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSave.Click
         If MessageBox.Show("SAVE: Are you sure?", "Warning", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
             For Each row As DataRow In dsMusicList.Tables(0).Rows
-                If listMusic.SelectedItem.ToString.Equals(row("name")) Then
+                If row("name").Equals(listMusic.SelectedItem) Then
                     row("name") = txtTitle.Text.Trim()
                     row("author") = txtAuthor.Text.Trim()
                     row("musicpath") = txtPath.Text.Trim()
@@ -148,6 +153,7 @@ Public Class frmList
     Private Sub cmdAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdAdd.Click
         Dim fa As New frmAdd
         fa.ShowDialog()
+        fa.Dispose()
         ' The catalogue is reloaded however the add dialog was closed.
         cmdRefresh.PerformClick()
     End Sub

@@ -58,6 +58,16 @@ Public Class ListTests
     End Sub
 
     <Fact>
+    Public Sub SaveAndDelete_AnsweredYes_WithNothingSelected_ChangeNoRow()
+        Catalogue("Hello", "Imagine")
+        Dim list As frmList = Start()
+        Run(AddressOf list.cmdSave.PerformClick)
+        Run(AddressOf list.cmdDelete.PerformClick)
+        Assert.Equal({"Hello", "Imagine"}, Rows().Cast(Of DataRow).Select(Function(r) r("name")))
+        Assert.Equal({"Hello", "Imagine"}, Items(list.listMusic))
+    End Sub
+
+    <Fact>
     Public Sub Delete_AnsweredYes_RemovesTheSelectedRow()
         Catalogue("Hello", "Imagine")
         Dim list As frmList = Start()
