@@ -133,7 +133,8 @@ Public Class ReadOnlyTextBox
         Dim tmpArray(Number) As Integer
         Dim Chk As Boolean = True
         Dim cntNumber As Integer = 0
-        ' Number must not exceed the count of non-blank words, or this loop never ends.
+        ' A Number above the count of non-blank words is refused, as this loop would never end.
+        If Number > WordArray.Count(Function(w) w.Trim <> "") Then Throw New ArgumentOutOfRangeException("Number")
         Do Until Not cntNumber <> Number
             rnd = myRnd.Next(WordArray.Length)
             If Not WordArray(rnd).Trim.Equals("") And Not WordArray(rnd).Trim.Equals(vbNewLine) And Not WordArray(rnd).Trim.Equals(vbCr) And Not WordArray(rnd).Trim.Equals(vbLf) Then

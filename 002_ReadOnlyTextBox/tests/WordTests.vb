@@ -62,6 +62,10 @@ Public Class WordTests
             Assert.Equal(picked.OrderBy(Function(p) p), picked)
             Assert.Subset(New HashSet(Of Integer) From {0, 1, 3}, New HashSet(Of Integer)(picked))
         Next
+        ' Asking for more than the non-blank words is refused, not looped on forever.
+        Dim tooMany As Task(Of Integer()) = Task.Run(Function() Box.RandomWords(4, Lyrics, "string"))
+        Assert.True(CType(tooMany, IAsyncResult).AsyncWaitHandle.WaitOne(5000))
+        Assert.IsType(Of ArgumentOutOfRangeException)(tooMany.Exception.InnerException)
     End Sub
 
     <Fact>
