@@ -15,8 +15,8 @@ Public Class ReadOnlyTextBox
         Get
             Dim wordSplit() As Char = {" ", vbNewLine, vbCrLf, vbLf}
             Dim tmpWordArray() As String = Me.Text.Split(wordSplit)
-            ' The array has one more slot than Index; the last slot stays Nothing.
-            Dim WordArray(Index.Length) As String
+            ' One word for each index, in the order of Index.
+            Dim WordArray(Index.Length - 1) As String
             For tmp As Integer = 0 To Index.Length - 1
                 WordArray(tmp) = tmpWordArray(Index(tmp) - 1)
             Next

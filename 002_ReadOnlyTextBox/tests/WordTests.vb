@@ -20,9 +20,9 @@ Public Class WordTests
     End Sub
 
     <Fact>
-    Public Sub FindWord_ByIndexes_KeepsTheirOrder_WithOneMoreEmptySlot()
+    Public Sub FindWord_ByIndexes_GivesOneWordEach_InTheirOrder()
         Dim box As New Box With {.Text = Lyrics}
-        Assert.Equal({"c", "a", Nothing}, box.FindWord(New Integer() {4, 1}))
+        Assert.Equal({"c", "a"}, box.FindWord(New Integer() {4, 1}))
     End Sub
 
     <Fact>
