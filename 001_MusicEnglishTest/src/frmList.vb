@@ -97,7 +97,7 @@ Public Class frmList
     Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click
 
         ' At least one row is always kept; with one row or fewer the delete is refused.
-        If Not dsMusicList.Tables(0).Rows.Count <= 1 Then
+        If dsMusicList.Tables(0).Rows.Count > 1 Then
             If MessageBox.Show("DELETE: Are you sure?", "Warning", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = Windows.Forms.DialogResult.Yes Then
                 For Each row As DataRow In dsMusicList.Tables(0).Rows
                     If row("name").Equals(listMusic.SelectedItem) Then

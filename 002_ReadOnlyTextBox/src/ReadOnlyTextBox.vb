@@ -128,14 +128,13 @@ Public Class ReadOnlyTextBox
     Public Shared Function RandomWords(ByVal Number As Integer, ByVal WordString As String, ByVal OptionString As String) As Integer()
         Dim WordArray() As String = ToArrayWord(WordString, OptionString)
         Dim myRnd As New Random
-        Dim tmp As Integer = -1
         Dim rnd As Integer = -1
         Dim tmpArray(Number) As Integer
         Dim Chk As Boolean = True
         Dim cntNumber As Integer = 0
         ' A Number above the count of non-blank words is refused, as this loop would never end.
         If Number > WordArray.Count(Function(w) w.Trim <> "") Then Throw New ArgumentOutOfRangeException("Number")
-        Do Until Not cntNumber <> Number
+        Do Until cntNumber = Number
             rnd = myRnd.Next(WordArray.Length)
             If Not WordArray(rnd).Trim.Equals("") And Not WordArray(rnd).Trim.Equals(vbNewLine) And Not WordArray(rnd).Trim.Equals(vbCr) And Not WordArray(rnd).Trim.Equals(vbLf) Then
                 Chk = True
@@ -147,8 +146,7 @@ Public Class ReadOnlyTextBox
                 Next
 
                 If Chk Then
-                    tmp = rnd
-                    tmpArray(cntNumber) = tmp
+                    tmpArray(cntNumber) = rnd
                     cntNumber += 1
                 End If
             End If
